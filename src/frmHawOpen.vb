@@ -1,0 +1,63 @@
+Public Class frmHawOpen
+
+    Private Sub frmBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmBrowse1.Click
+
+        Dim dlg As New OpenFileDialog()
+
+        dlg.Filter = "SIF File|*.sif|All Files|*.*"
+
+        Dim r As DialogResult = dlg.ShowDialog()
+        If r = Windows.Forms.DialogResult.OK Then
+            Me.txtSIF1.Text = dlg.FileName
+            ' The file is loaded as soon as it is picked, so frmMain holds the table before
+            ' Continue is pressed.
+            frmMain.mysif1 = clsSIF.SIFToDT(Me.txtSIF1.Text)
+        End If
+
+    End Sub
+
+    Private Sub frmBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmBrowse2.Click
+
+        Dim dlg As New OpenFileDialog()
+
+        dlg.Filter = "SIF File|*.sif|All Files|*.*"
+
+        Dim r As DialogResult = dlg.ShowDialog()
+        If r = Windows.Forms.DialogResult.OK Then
+            Me.txtSIF2.Text = dlg.FileName
+            frmMain.mysif2 = clsSIF.SIFToDT(Me.txtSIF2.Text)
+        End If
+
+    End Sub
+
+    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs)
+        Me.Close()
+
+    End Sub
+
+    Private Sub btnCompare_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCompare.Click
+        ' Only the read-only path boxes are checked, and they are set only after a file is picked
+        ' in a browse dialog.
+        If Me.txtSIF1.Text <> "" And Me.txtSIF2.Text <> "" Then
+            Me.DialogResult = Windows.Forms.DialogResult.OK
+        Else
+            MsgBox("Please select your files before continuing.", MsgBoxStyle.Exclamation)
+            ' The designer gives btnCompare DialogResult OK, so resetting to None here keeps the
+            ' dialog open while a file is missing.
+            Me.DialogResult = Windows.Forms.DialogResult.None
+        End If
+
+    End Sub
+
+    Private Sub frmHawOpen_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+    End Sub
+
+    Private Sub Panel1_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
+
+        ' Painting happens in the panel's Graphics, so the form-sized rectangle is clipped to the
+        ' banner.
+        e.Graphics.FillRectangle(PaintBG(Me.Panel1.Height), Me.ClientRectangle)
+
+    End Sub
+End Class
