@@ -42,8 +42,7 @@ Public Class frmHawOpen
             Me.DialogResult = Windows.Forms.DialogResult.OK
         Else
             MsgBox("Please select your files before continuing.", MsgBoxStyle.Exclamation)
-            ' The designer gives btnCompare DialogResult OK, so resetting to None here keeps the
-            ' dialog open while a file is missing.
+            ' None keeps the dialog open while a file is missing.
             Me.DialogResult = Windows.Forms.DialogResult.None
         End If
 

@@ -21,19 +21,22 @@ Public Class frmMain
     End Sub
 
     Private Sub OpenToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenToolStripMenuItem.Click
-        Dim dlg As Object
         If My.Settings.defaultmfg = 1 Then
-            dlg = New frmTekOpen
+            Using dlg As New frmTekOpen
+                If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then Compare(dlg.txtSIF1.Text, dlg.txtSIF2.Text)
+            End Using
         Else
-            dlg = New frmHawOpen
+            Using dlg As New frmHawOpen
+                If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then Compare(dlg.txtSIF1.Text, dlg.txtSIF2.Text)
+            End Using
         End If
-        Using dlg
-            If dlg.ShowDialog(Me) = Windows.Forms.DialogResult.OK Then
-                mysif = dlg.txtSIF1.Text
-                myxml = dlg.txtSIF2.Text
-                clsSIF.CompareRows(mysif1, mysif2)
-            End If
-        End Using
+    End Sub
+
+    ' The dialog has already loaded both files into mysif1 and mysif2.
+    Private Sub Compare(siffile As String, secondfile As String)
+        mysif = siffile
+        myxml = secondfile
+        clsSIF.CompareRows(mysif1, mysif2)
     End Sub
 
     Private Sub Mode_Click(sender As System.Object, e As System.EventArgs) Handles SIFXMLToolStripMenuItem.Click, SIFSIFToolStripMenuItem.Click

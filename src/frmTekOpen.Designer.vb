@@ -107,7 +107,6 @@ Partial Class frmTekOpen
         'btnCompare
         '
         Me.btnCompare.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnCompare.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnCompare.Location = New System.Drawing.Point(437, 179)
         Me.btnCompare.Name = "btnCompare"
         Me.btnCompare.Size = New System.Drawing.Size(74, 23)

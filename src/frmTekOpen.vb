@@ -30,7 +30,6 @@ Public Class frmTekOpen
             DialogResult = Windows.Forms.DialogResult.OK
         Else
             MsgBox("Please select your files before continuing.", MsgBoxStyle.Exclamation)
-            ' btnCompare has DialogResult OK in the designer, so a click would close the form;
             ' None keeps it open until both files are chosen.
             DialogResult = Windows.Forms.DialogResult.None
         End If

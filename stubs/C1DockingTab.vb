@@ -1,6 +1,7 @@
 ' Stand-in for ComponentOne's C1DockingTab and C1DockingTabPage (C1.Win.C1Command), which no
 ' registry here serves: a plain TabControl and TabPage with only the members that frmMain and
 ' clsSIF use. TabVisible takes a page's tab out of the strip and puts it back in its place.
+Imports System
 Imports System.Collections.Generic
 Imports System.Windows.Forms
 
@@ -19,6 +20,22 @@ Namespace C1.Win.C1Command
                 Pages.Add(page)
                 page.Owner = Me
             End If
+        End Sub
+
+        ' Every page's controls are made with the tab, not when the page is first shown, so that a
+        ' grid bound on a page behind another keeps the columns it was given.
+        Protected Overrides Sub OnHandleCreated(e As EventArgs)
+            MyBase.OnHandleCreated(e)
+            For Each page As C1DockingTabPage In Pages
+                CreateHandles(page)
+            Next
+        End Sub
+
+        Private Shared Sub CreateHandles(control As Control)
+            Dim handle As IntPtr = control.Handle
+            For Each child As Control In control.Controls
+                CreateHandles(child)
+            Next
         End Sub
     End Class
 
