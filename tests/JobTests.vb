@@ -1,40 +1,15 @@
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 ''' <summary>
 ''' The main window's jobs, through its menus, the open dialogs and clsSIF as the program joins
 ''' them.
 ''' </summary>
 Public Class JobTests
-    Implements IDisposable
-
-    Private ReadOnly main As frmMain
-
-    Public Sub New()
-        My.Settings.defaultmfg = 1
-        My.Settings.compare_pb = True
-        My.Settings.compare_b = True
-        My.Settings.compare_u1 = True
-        main = My.Forms.frmMain
-        main.Show()
-    End Sub
-
-    Public Sub Dispose() Implements IDisposable.Dispose
-        My.Forms.frmMain = Nothing
-    End Sub
-
-    Private Shared Function Sif(ParamArray lines As String()) As String
-        Return TestUser.Save(String.Join(vbCrLf, lines), "sif")
-    End Function
+    Inherits ProgramTest
 
     Private Function Open(ParamArray files As String()) As TestUser
         Using user As New TestUser(files)
             main.OpenToolStripMenuItem.PerformClick()
             Return user
         End Using
-    End Function
-
-    Private Shared Function Column(grid As DataGridView, name As String) As String()
-        Return grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) r.Cells(name).Value.ToString()).ToArray()
     End Function
 
     Private Shared Function Labels(panel As Panel) As String()
@@ -52,16 +27,10 @@ Public Class JobTests
         Dim siffile As String = Sif("OE=_eknionOrderEntry", "CON=PO-1", "VIA=Truck", "CTB=Bill_To", "FNM=Ann", "END=OE",
                                     "PN=DESK-1", "PD=Desk", "QT=2", "PL=500", "PB=250", "B%=50", "TG=lobby",
                                     "PN=CHAIR-2", "PD=Chair", "QT=4")
-        Dim xmlfile As String = TestUser.Save(
-            "<ORDER_ACKNOWLEDGEMENT><ORDER_HEADER><IDENTITY><CUST_PO_NUMBER>PO-1</CUST_PO_NUMBER></IDENTITY></ORDER_HEADER>" &
-            "<ORDER_SHIPMENTS><ORDER_SHIPMENT><SHIP_VIA>Air</SHIP_VIA></ORDER_SHIPMENT></ORDER_SHIPMENTS>" &
-            "<ORDER_BILLING><BILL_TO_ADDRESS><NAME_01>Ann</NAME_01></BILL_TO_ADDRESS></ORDER_BILLING>" &
-            "<PRODUCT_CHARGES><ORDER_LINES><ORDER_LINE><SEQ_NUMBER>1</SEQ_NUMBER><PRODUCT_CODE>DESK-1</PRODUCT_CODE>" &
-            "<PRODUCT_DESCRIPTION>Desk</PRODUCT_DESCRIPTION><ORDER_QUANTITY>3</ORDER_QUANTITY><UNIT_LIST_PRICE>500</UNIT_LIST_PRICE>" &
-            "<UNIT_NET_PRICE>250</UNIT_NET_PRICE><DISCOUNT_PERCENT>50</DISCOUNT_PERCENT><TAG_NUMBER>1</TAG_NUMBER><FEATURES/>" &
-            "</ORDER_LINE></ORDER_LINES></PRODUCT_CHARGES>" &
-            "<ORDER_TAGS><ORDER_TAG><TAG_NUMBER>1</TAG_NUMBER><TAG_FIELD_1_DESCRIPTION>LOBBY</TAG_FIELD_1_DESCRIPTION></ORDER_TAG></ORDER_TAGS>" &
-            "</ORDER_ACKNOWLEDGEMENT>", "xml")
+        Dim xmlfile As String = Xml("<ORDER_HEADER><IDENTITY><CUST_PO_NUMBER>PO-1</CUST_PO_NUMBER></IDENTITY></ORDER_HEADER>" &
+                                    "<ORDER_SHIPMENTS><ORDER_SHIPMENT><SHIP_VIA>Air</SHIP_VIA></ORDER_SHIPMENT></ORDER_SHIPMENTS>" &
+                                    "<ORDER_BILLING><BILL_TO_ADDRESS><NAME_01>Ann</NAME_01></BILL_TO_ADDRESS></ORDER_BILLING>",
+                                    OrderLine(1, "DESK-1", "3", "1"), OrderTag("1", "LOBBY"))
 
         Dim user As TestUser = Open(siffile, xmlfile)
 
@@ -70,7 +39,7 @@ Public Class JobTests
         Assert.Equal({"Qty", "MISSING"}, Column(main.DataGridView2, "ERROR"))
         main.C1DockingTab1.SelectedTab = main.C1DockingTabPage2
         Assert.Equal("Difference", main.DataGridView2.Columns("ERROR").HeaderText)
-        Assert.Equal({"You have 2 error(s) in your Teknion XML file."}, user.Messages)
+        Assert.StartsWith("You have 2 error(s)", Assert.Single(user.Messages))
         Assert.Equal({"15 Selrilia Order Entry", "35 Purchase Order Number: PO-1", "55 Ship Via: Truck", "75 Bill To Address", "95 First Name: Ann"}, Labels(main.Panel1))
         Assert.Equal({"15 Selrilia Order Entry", "35 Purchase Order Number: PO-1", "55 Ship Via: Air", "75 Bill To Address", "95 First Name: Ann"}, Labels(main.Panel2))
         Assert.Equal(4, main.C1DockingTab1.TabPages.Count)

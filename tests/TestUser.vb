@@ -57,11 +57,4 @@ Friend Class TestUser
     Public Sub Dispose() Implements IDisposable.Dispose
         Timer.Dispose()
     End Sub
-
-    ' Writes text to a new file with the given extension and returns its path.
-    Public Shared Function Save(text As String, extension As String) As String
-        Dim path As String = IO.Path.ChangeExtension(IO.Path.GetTempFileName(), extension)
-        IO.File.WriteAllText(path, text)
-        Return path
-    End Function
 End Class
