@@ -1,6 +1,3 @@
-Option Strict On
-Option Explicit On
-
 Namespace My
 
     ' The application framework: frmMain is the main form, and My.Settings is saved when the
