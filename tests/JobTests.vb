@@ -80,7 +80,6 @@ Public Class JobTests
 
     <Fact>
     Public Sub AboutShowsTheVersion()
-        Open()
         Using New TestUser()
             main.AboutToolStripMenuItem.PerformClick()
         End Using
