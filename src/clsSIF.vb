@@ -63,8 +63,9 @@ Public Class clsSIF
 DoInsert:
                             ' These part numbers begin a totals block. While subtotalflag is 1,
                             ' every field line is ignored until the next real PN=, so totals never
-                            ' leak into the pending item.
-                            If xmlstring = "SUBTOTAL" Or xmlstring = "TAX" Or xmlstring = "RDI" Then
+                            ' leak into the pending item. At the end of the file the pending item is
+                            ' written instead.
+                            If line IsNot Nothing AndAlso (xmlstring = "SUBTOTAL" Or xmlstring = "TAX" Or xmlstring = "RDI") Then
                                 subtotalflag = 1
                                 GoTo done
                             End If
@@ -80,9 +81,8 @@ DoInsert:
                                 If tag = "" Then
                                     ' A row is written only when the next PN= line arrives, so the
                                     ' fields gathered since the previous PN= belong to the
-                                    ' previous part. Only params and tag are cleared afterwards;
-                                    ' description, qty, prices, discount and tag text keep the
-                                    ' last item's values until a later line overwrites them.
+                                    ' previous part. All of them are cleared afterwards, so a
+                                    ' part that lacks a line leaves that field empty.
                                     table.Rows.Add(itemnum.ToString, "", "", partnum, partdesc, qty, unitlist, unitdealer, dealerpct, tagdesc, params.TrimEnd(";"))
                                 Else
                                     table.Rows.Add(itemnum.ToString, "", "SPC", partnum, partdesc, qty, unitlist, unitdealer, dealerpct, tagdesc, params.TrimEnd(";"))
@@ -92,10 +92,16 @@ DoInsert:
                                     partnum = ""
                                 End If
 
-                                If idstring = "PN=" Then
+                                If idstring = "PN=" AndAlso line IsNot Nothing Then
                                     newrowflag = 0
                                     params = ""
                                     tag = ""
+                                    partdesc = ""
+                                    qty = ""
+                                    unitlist = ""
+                                    unitdealer = ""
+                                    dealerpct = ""
+                                    tagdesc = ""
                                 Else
                                     GoTo EndInsert
                                 End If
@@ -135,7 +141,7 @@ DoInsert:
                                     Dim xseven As Double = CDbl(xmlstring)
                                     ' Columns are untyped strings and are compared as text, so the
                                     ' percent is normalised first. For example, "45.000" becomes
-                                    ' "45". An empty value keeps the previous item's percent.
+                                    ' "45". An empty value leaves the percent as it was.
                                     dealerpct = xseven.ToString("G", Globalization.CultureInfo.InvariantCulture)
                                 End If
                             End If
@@ -272,8 +278,8 @@ EndInsert:
 
                 ' This assumes SEQ_NUMBER counts up from 1. Gaps get blank MISSING rows so that
                 ' row index i holds sequence i+1. For example, sequences 1, 2, 5 give rows 1, 2, 3
-                ' MISSING, 4 MISSING, 5.
-                Do While (itemnum <> seqnum)
+                ' MISSING, 4 MISSING, 5. A repeated or lower number takes the next row.
+                Do While (itemnum < seqnum)
                     table.Rows.Add(itemnum.ToString, partstatus, "MISSING", "", "", "", "", "", "", "", "")
                     itemnum = itemnum + 1
                 Loop
@@ -314,7 +320,8 @@ EndInsert:
                 ' 21. Single quotes are doubled to keep the filter expression valid.
                 foundrows = xmltable.Select("ID like '%" & siftable.Rows(rowindex)("ID").ToString.Replace("'", "''") & "%'")
             ElseIf My.Settings.defaultmfg = 2 Then 'LanleVel
-                foundrows = xmltable.Select("SIF_PN like '%" & siftable.Rows(rowindex)("SIF_PN").ToString.Replace("'", "''") & "%'")
+                ' Part numbers must match whole, so a part is not found inside a longer one.
+                foundrows = xmltable.Select("SIF_PN = '" & siftable.Rows(rowindex)("SIF_PN").ToString.Replace("'", "''") & "'")
             End If
             ' A blank MISSING row is inserted at the same index so both tables stay aligned row
             ' for row. SetErrorMsg compares by position.
@@ -645,7 +652,8 @@ EndInsert:
                 ' the other table's row at the same index.
                 If offset > 2 Then 'skip first 3 columns
 
-                    mycurrentvalstring = mytable2.Rows(rowindex).Item(offset)
+                    ' A MISSING placeholder's values are null and read as empty.
+                    mycurrentvalstring = mytable2.Rows(rowindex).Item(offset).ToString
 
                     If currentval <> mycurrentvalstring Then
                         Dim errormsg As String = ""

@@ -14,7 +14,9 @@ Public Class frmAbout
     End Sub
 
     Private Sub Panel1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
-        e.Graphics.FillRectangle(PaintBG(Panel1.Height), Me.ClientRectangle)
+        Using brush = PaintBG(Panel1.Height)
+            e.Graphics.FillRectangle(brush, Me.ClientRectangle)
+        End Using
     End Sub
 
 End Class

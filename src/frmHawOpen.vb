@@ -56,7 +56,9 @@ Public Class frmHawOpen
 
         ' Painting happens in the panel's Graphics, so the form-sized rectangle is clipped to the
         ' banner.
-        e.Graphics.FillRectangle(PaintBG(Me.Panel1.Height), Me.ClientRectangle)
+        Using brush = PaintBG(Me.Panel1.Height)
+            e.Graphics.FillRectangle(brush, Me.ClientRectangle)
+        End Using
 
     End Sub
 End Class

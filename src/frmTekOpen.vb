@@ -40,7 +40,9 @@ Public Class frmTekOpen
 
     Private Sub Panel1_Paint(sender As System.Object, e As System.Windows.Forms.PaintEventArgs) Handles Panel1.Paint
         ' The gradient spans exactly the panel's height.
-        e.Graphics.FillRectangle(modPaint.PaintBG(Panel1.Height), Me.ClientRectangle)
+        Using brush = modPaint.PaintBG(Panel1.Height)
+            e.Graphics.FillRectangle(brush, Me.ClientRectangle)
+        End Using
     End Sub
 
 End Class
