@@ -63,9 +63,8 @@ Public Class clsSIF
 DoInsert:
                             ' These part numbers begin a totals block. While subtotalflag is 1,
                             ' every field line is ignored until the next real PN=, so totals never
-                            ' leak into the pending item. At the end of the file the pending item is
-                            ' written instead.
-                            If line IsNot Nothing AndAlso (xmlstring = "SUBTOTAL" Or xmlstring = "TAX" Or xmlstring = "RDI") Then
+                            ' leak into the pending item.
+                            If xmlstring = "SUBTOTAL" Or xmlstring = "TAX" Or xmlstring = "RDI" Then
                                 subtotalflag = 1
                                 GoTo done
                             End If
@@ -92,7 +91,7 @@ DoInsert:
                                     partnum = ""
                                 End If
 
-                                If idstring = "PN=" AndAlso line IsNot Nothing Then
+                                If idstring = "PN=" Then
                                     newrowflag = 0
                                     params = ""
                                     tag = ""
@@ -188,7 +187,11 @@ done:
                     line = fileReader.ReadLine
 
                     'If we hit the end of the file but have a part number in our var, then force insertion.
+                    ' The last line's id and value are cleared first, so the insert ends the read
+                    ' instead of taking that line again.
                     If (line Is Nothing) AndAlso (partnum <> "") Then
+                        idstring = ""
+                        xmlstring = ""
                         GoTo DoInsert
                     End If
                 Loop
