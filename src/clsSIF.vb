@@ -15,7 +15,6 @@ Public Class clsSIF
         Next
 
         Try
-            Dim rowindex As Integer = 0
             Dim newrowflag As Integer = 0
             Dim line As String = ""
             Dim itemnum As Integer = 0
@@ -28,13 +27,11 @@ Public Class clsSIF
             Dim params As String = ""
             Dim tag As String = ""
             Dim tagdesc As String = ""
-            Dim tagflag As Integer = 0
 
             Dim onflag As Integer = 0 'for tracking when param lines
             Dim subtotalflag As Integer = 0 'if a subtotal line is hit, we raise the flag
-            Dim idflag As String
             Dim idstring As String
-            Dim xmlstring As String
+            Dim valuestring As String
 
             Using fileReader As StreamReader = New StreamReader(siffile)
                 line = fileReader.ReadLine
@@ -44,8 +41,7 @@ Public Class clsSIF
                     ' A line shorter than three characters throws here. Parsing stops, and the
                     ' rows added so far are returned after the message.
                     idstring = line.Substring(0, 3)
-                    xmlstring = line.Substring(3, line.Length - 3)
-                    idflag = line.Substring(0, 2)
+                    valuestring = line.Substring(3, line.Length - 3)
 
                     Select Case idstring
 
@@ -55,7 +51,7 @@ Public Class clsSIF
                                 GoTo done
                             End If
 
-                            tag = xmlstring 'what to do with TAG numbers?
+                            tag = valuestring 'what to do with TAG numbers?
                             GoTo done
 
                         Case "PN="
@@ -64,7 +60,7 @@ DoInsert:
                             ' These part numbers begin a totals block. While subtotalflag is 1,
                             ' every field line is ignored until the next real PN=, so totals never
                             ' leak into the pending item.
-                            If xmlstring = "SUBTOTAL" Or xmlstring = "TAX" Or xmlstring = "RDI" Then
+                            If valuestring = "SUBTOTAL" Or valuestring = "TAX" Or valuestring = "RDI" Then
                                 subtotalflag = 1
                                 GoTo done
                             End If
@@ -109,67 +105,65 @@ DoInsert:
 
                             onflag = 0
 
-                            partnum = xmlstring
+                            partnum = valuestring
                             newrowflag = 1
                             GoTo done
 
                         Case "PD="
                             If subtotalflag <> 1 Then
-                                partdesc = xmlstring
+                                partdesc = valuestring
                             End If
 
                         Case "QT="
                             If subtotalflag <> 1 Then
-                                qty = xmlstring
+                                qty = valuestring
                             End If
 
                         Case "PL="
                             If subtotalflag <> 1 Then
-                                unitlist = xmlstring
+                                unitlist = valuestring
                             End If
 
 
                         Case "PB="
                             If subtotalflag <> 1 Then
-                                unitdealer = xmlstring
+                                unitdealer = valuestring
                             End If
 
                         Case "B%="
                             If subtotalflag <> 1 Then
-                                If xmlstring <> "" Then
-                                    Dim xseven As Double = CDbl(xmlstring)
+                                If valuestring <> "" Then
                                     ' Columns are untyped strings and are compared as text, so the
                                     ' percent is normalised first. For example, "45.000" becomes
                                     ' "45". An empty value leaves the percent as it was.
-                                    dealerpct = xseven.ToString("G", Globalization.CultureInfo.InvariantCulture)
+                                    dealerpct = CDbl(valuestring).ToString("G", Globalization.CultureInfo.InvariantCulture)
                                 End If
                             End If
 
                         ' PB= and BP= both fill the unit dealer price, and whichever comes later
                         ' in the item wins.
-                        Case "BP=" '7 and 8 are same thing
+                        Case "BP="
                             If subtotalflag <> 1 Then
-                                unitdealer = xmlstring
+                                unitdealer = valuestring
                             End If
 
                         Case "P%="
                             If subtotalflag <> 1 Then
-                                If xmlstring <> "" Then
-                                    Dim xeight As Double = CDbl(xmlstring)
-                                    dealerpct = xeight.ToString("G", Globalization.CultureInfo.InvariantCulture)
+                                If valuestring <> "" Then
+                                    dealerpct = CDbl(valuestring).ToString("G", Globalization.CultureInfo.InvariantCulture)
                                 End If
                             End If
 
                         Case "U1="
                             If subtotalflag <> 1 Then
-                                tagdesc = xmlstring.ToUpper 'what to do with TAG numbers? for now we use U1
+                                tagdesc = valuestring.ToUpper 'what to do with TAG numbers? for now we use U1
                             End If
 
                         ' TG= and U1= share tagdesc, and the later line wins. Upper-casing keeps
                         ' case from counting as a Tag 1 difference.
                         Case "TG="
                             If subtotalflag <> 1 Then
-                                tagdesc = xmlstring.ToUpper  'what to do with TAG numbers? for now we use U1
+                                tagdesc = valuestring.ToUpper  'what to do with TAG numbers? for now we use U1
                             End If
 
                         Case "ON="
@@ -178,7 +172,7 @@ DoInsert:
 
                                 ' Codes gather as "A;B;" and the trailing ";" is trimmed at
                                 ' insert, giving "A;B".
-                                params = params + xmlstring + ";"
+                                params = params + valuestring + ";"
 
                             End If
 
@@ -191,7 +185,7 @@ done:
                     ' instead of taking that line again.
                     If (line Is Nothing) AndAlso (partnum <> "") Then
                         idstring = ""
-                        xmlstring = ""
+                        valuestring = ""
                         GoTo DoInsert
                     End If
                 Loop
@@ -482,23 +476,23 @@ EndInsert:
             Do Until line Is Nothing
 
                 Dim idstring As String = ""
-                Dim xmlstring As String = ""
+                Dim valuestring As String = ""
                 Dim headername As String = ""
 
                 Try
                     idstring = line.Substring(0, 3)
                     ' The value starts at index 4, one character past the three-character id. On a
-                    ' short line, idstring and xmlstring stay empty.
-                    xmlstring = line.Substring(4, line.Length - 4)
+                    ' short line, idstring and valuestring stay empty.
+                    valuestring = line.Substring(4, line.Length - 4)
                 Catch
                 End Try
 
                 ' Header scanning stops at the first of these markers.
-                If (idstring = "END") And (xmlstring = "OE") Then Exit Do
-                If (idstring = "CTB") And (xmlstring = "Dealer") Then Exit Do
-                If (idstring = "CTB") And (xmlstring = "Dealer_Contact") Then Exit Do
+                If (idstring = "END") And (valuestring = "OE") Then Exit Do
+                If (idstring = "CTB") And (valuestring = "Dealer") Then Exit Do
+                If (idstring = "CTB") And (valuestring = "Dealer_Contact") Then Exit Do
 
-                If (idstring = "OE=") And (xmlstring = "eknionOrderEntry") Then
+                If (idstring = "OE=") And (valuestring = "eknionOrderEntry") Then
                     ' As used below, column 0 of a headers row is an XPath, column 1 is the SIF
                     ' line id and column 2 is the label text. Row 0, column 2 is the section
                     ' heading.
@@ -526,7 +520,7 @@ EndInsert:
                     frmMain.Panel1.Controls.Add(labelteknion1)
                     frmMain.Panel2.Controls.Add(labelteknion2)
 
-                ElseIf (idstring = "CTB") And (xmlstring = "Bill_To") Then
+                ElseIf (idstring = "CTB") And (valuestring = "Bill_To") Then
                     headers = clsVars.billtofields
                     headername = headers.GetValue(0, 2)
                     tekpoint = New System.Drawing.Point(spacing, sifstartheaders)
@@ -550,7 +544,7 @@ EndInsert:
                     End With
                     frmMain.Panel1.Controls.Add(labelteknion1)
                     frmMain.Panel2.Controls.Add(labelteknion2)
-                ElseIf (idstring = "CTB") And (xmlstring = "Ship_To") Then
+                ElseIf (idstring = "CTB") And (valuestring = "Ship_To") Then
                     headers = clsVars.Shiptofields
                     headername = headers.GetValue(0, 2)
                     tekpoint = New System.Drawing.Point(spacing, sifstartheaders)
@@ -598,7 +592,7 @@ EndInsert:
                         labelsarray1(ctr) = New Label
                         labelsarray1(ctr).Location = tekpoint
                         labelsarray1(ctr).Name = "lbl" + idnamesearch + "1"
-                        labelsarray1(ctr).Text = headername2 + ": " + xmlstring
+                        labelsarray1(ctr).Text = headername2 + ": " + valuestring
                         labelsarray1(ctr).AutoSize = True
                         Dim xmlfieldval As String = ""
 
