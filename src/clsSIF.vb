@@ -628,34 +628,34 @@ EndInsert:
 
         Try
             Dim offset As Integer = 0
-            Dim myfinalstring As String
-            Dim mycurrentvalstring As String
+            Dim mycolumnname As String
+            Dim myothervalstring As String
 
-            Dim mydoc As DataRow = mytable1.Rows(rowindex)
+            Dim myrow As DataRow = mytable1.Rows(rowindex)
             ' SPC and MISSING rows are labelled and not compared field by field. After this a row
             ' reads "Special", which CompareRows leaves out of the error count.
-            Select Case mydoc("ERROR") 'is this a manual insert?
+            Select Case myrow("ERROR") 'is this a manual insert?
                 Case "SPC"
                     'There is actually a part number that starts with SPC
-                    mydoc("ERROR") = "Special"
+                    myrow("ERROR") = "Special"
                     Exit Sub
                 Case "MISSING"
-                    mydoc("ERROR") = "MISSING"
+                    myrow("ERROR") = "MISSING"
                     Exit Sub
             End Select
 
-            For Each currentval As String In mydoc.ItemArray
+            For Each currentval As String In myrow.ItemArray
                 ' Columns 0 to 2 are ID, STATUS and ERROR. Comparison starts at SIF_PN and uses
                 ' the other table's row at the same index.
                 If offset > 2 Then 'skip first 3 columns
 
                     ' A MISSING placeholder's values are null and read as empty.
-                    mycurrentvalstring = mytable2.Rows(rowindex).Item(offset).ToString
+                    myothervalstring = mytable2.Rows(rowindex).Item(offset).ToString
 
-                    If currentval <> mycurrentvalstring Then
+                    If currentval <> myothervalstring Then
                         Dim errormsg As String = ""
-                        myfinalstring = mytable1.Columns(offset).ColumnName
-                        Select Case myfinalstring
+                        mycolumnname = mytable1.Columns(offset).ColumnName
+                        Select Case mycolumnname
                             Case "SIF_PN"
                                 errormsg = "Part Number"
                             Case "SIF_PD"
@@ -681,8 +681,7 @@ EndInsert:
                         ' Each new difference goes in front of the earlier ones, and Trim drops
                         ' the comma left when ERROR was empty. For example, "" becomes "Part
                         ' Number", and a later Qty difference gives "Qty,Part Number".
-                        Dim newstr As Object = errormsg & "," & mydoc("ERROR")
-                        mydoc("ERROR") = newstr.Trim(",")
+                        myrow("ERROR") = (errormsg & "," & myrow("ERROR")).Trim(",")
                     End If
                 End If
 NextColumn:
