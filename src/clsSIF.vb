@@ -433,18 +433,18 @@ EndInsert:
     ''' Copies widths and heights so the two grids line up row for row. Exceptions are swallowed,
     ''' for example when the second grid has fewer rows, and the result is always True.
     ''' </summary>
-    Public Shared Function MatchDGV(ByRef mysif As DataGridView, ByRef myxml As DataGridView) As Boolean
+    Public Shared Function MatchDGV(ByRef sifgrid As DataGridView, ByRef xmlgrid As DataGridView) As Boolean
         Try
 
-            mysif.ClearSelection()
-            myxml.ClearSelection()
+            sifgrid.ClearSelection()
+            xmlgrid.ClearSelection()
 
-            For column As Integer = 0 To mysif.Columns.Count - 1
-                myxml.Columns(column).Width = mysif.Columns(column).Width
+            For column As Integer = 0 To sifgrid.Columns.Count - 1
+                xmlgrid.Columns(column).Width = sifgrid.Columns(column).Width
             Next
 
-            For row As Integer = 0 To mysif.Rows.Count - 1
-                myxml.Rows(row).Height = mysif.Rows(row).Height
+            For row As Integer = 0 To sifgrid.Rows.Count - 1
+                xmlgrid.Rows(row).Height = sifgrid.Rows(row).Height
             Next
 
         Catch ex As Exception
@@ -610,7 +610,7 @@ EndInsert:
                         labelsarray2(ctr).Location = tekpoint
                         labelsarray2(ctr).Name = "lbl" + idnamesearch + "2"
                         ' Line breaks become spaces so the value stays on one label line.
-                        labelsarray2(ctr).Text = headername2 + ": " + xmlfieldval.Replace(Chr(13), " ").Replace(Chr(10), " ")
+                        labelsarray2(ctr).Text = headername2 + ": " + xmlfieldval.Replace(vbCr, " ").Replace(vbLf, " ")
                         labelsarray2(ctr).AutoSize = True
                         frmMain.Panel1.Controls.AddRange(labelsarray1)
                         frmMain.Panel2.Controls.AddRange(labelsarray2)
