@@ -1,6 +1,6 @@
 Public Class frmHawOpen
 
-    Private Sub frmBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmBrowse1.Click
+    Private Sub btnBrowse1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse1.Click
 
         Dim dlg As New OpenFileDialog()
 
@@ -16,7 +16,7 @@ Public Class frmHawOpen
 
     End Sub
 
-    Private Sub frmBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmBrowse2.Click
+    Private Sub btnBrowse2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnBrowse2.Click
 
         Dim dlg As New OpenFileDialog()
 

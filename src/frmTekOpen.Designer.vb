@@ -24,8 +24,8 @@ Partial Class frmTekOpen
     Private Sub InitializeComponent()
         Me.GroupBox1 = New System.Windows.Forms.GroupBox()
         Me.lblSIF = New System.Windows.Forms.Label()
-        Me.frmBrowse1 = New System.Windows.Forms.Button()
-        Me.frmBrowse2 = New System.Windows.Forms.Button()
+        Me.btnBrowse1 = New System.Windows.Forms.Button()
+        Me.btnBrowse2 = New System.Windows.Forms.Button()
         Me.txtSIF2 = New System.Windows.Forms.TextBox()
         Me.txtSIF1 = New System.Windows.Forms.TextBox()
         Me.lblXML = New System.Windows.Forms.Label()
@@ -40,8 +40,8 @@ Partial Class frmTekOpen
         'GroupBox1
         '
         Me.GroupBox1.Controls.Add(Me.lblSIF)
-        Me.GroupBox1.Controls.Add(Me.frmBrowse1)
-        Me.GroupBox1.Controls.Add(Me.frmBrowse2)
+        Me.GroupBox1.Controls.Add(Me.btnBrowse1)
+        Me.GroupBox1.Controls.Add(Me.btnBrowse2)
         Me.GroupBox1.Controls.Add(Me.txtSIF2)
         Me.GroupBox1.Controls.Add(Me.txtSIF1)
         Me.GroupBox1.Controls.Add(Me.lblXML)
@@ -61,23 +61,23 @@ Partial Class frmTekOpen
         Me.lblSIF.TabIndex = 3
         Me.lblSIF.Text = "SIF:"
         '
-        'frmBrowse1
+        'btnBrowse1
         '
-        Me.frmBrowse1.Location = New System.Drawing.Point(424, 21)
-        Me.frmBrowse1.Name = "frmBrowse1"
-        Me.frmBrowse1.Size = New System.Drawing.Size(55, 23)
-        Me.frmBrowse1.TabIndex = 0
-        Me.frmBrowse1.Text = "Browse"
-        Me.frmBrowse1.UseVisualStyleBackColor = True
+        Me.btnBrowse1.Location = New System.Drawing.Point(424, 21)
+        Me.btnBrowse1.Name = "btnBrowse1"
+        Me.btnBrowse1.Size = New System.Drawing.Size(55, 23)
+        Me.btnBrowse1.TabIndex = 0
+        Me.btnBrowse1.Text = "Browse"
+        Me.btnBrowse1.UseVisualStyleBackColor = True
         '
-        'frmBrowse2
+        'btnBrowse2
         '
-        Me.frmBrowse2.Location = New System.Drawing.Point(424, 47)
-        Me.frmBrowse2.Name = "frmBrowse2"
-        Me.frmBrowse2.Size = New System.Drawing.Size(55, 23)
-        Me.frmBrowse2.TabIndex = 1
-        Me.frmBrowse2.Text = "Browse"
-        Me.frmBrowse2.UseVisualStyleBackColor = True
+        Me.btnBrowse2.Location = New System.Drawing.Point(424, 47)
+        Me.btnBrowse2.Name = "btnBrowse2"
+        Me.btnBrowse2.Size = New System.Drawing.Size(55, 23)
+        Me.btnBrowse2.TabIndex = 1
+        Me.btnBrowse2.Text = "Browse"
+        Me.btnBrowse2.UseVisualStyleBackColor = True
         '
         'txtSIF2
         '
@@ -175,8 +175,8 @@ Partial Class frmTekOpen
     End Sub
     Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
     Friend WithEvents lblSIF As System.Windows.Forms.Label
-    Friend WithEvents frmBrowse1 As System.Windows.Forms.Button
-    Friend WithEvents frmBrowse2 As System.Windows.Forms.Button
+    Friend WithEvents btnBrowse1 As System.Windows.Forms.Button
+    Friend WithEvents btnBrowse2 As System.Windows.Forms.Button
     Friend WithEvents txtSIF2 As System.Windows.Forms.TextBox
     Friend WithEvents txtSIF1 As System.Windows.Forms.TextBox
     Friend WithEvents lblXML As System.Windows.Forms.Label

@@ -1,6 +1,6 @@
 Public Class frmTekOpen
 
-    Private Sub frmBrowse1_Click(sender As System.Object, e As System.EventArgs) Handles frmBrowse1.Click
+    Private Sub btnBrowse1_Click(sender As System.Object, e As System.EventArgs) Handles btnBrowse1.Click
         Dim myof As New OpenFileDialog
         myof.Filter = "SIF File|*.sif|All Files|*.*"
         ' On Cancel the path and the previously loaded data stay as they were.
@@ -11,7 +11,7 @@ Public Class frmTekOpen
         End If
     End Sub
 
-    Private Sub frmBrowse2_Click(sender As System.Object, e As System.EventArgs) Handles frmBrowse2.Click
+    Private Sub btnBrowse2_Click(sender As System.Object, e As System.EventArgs) Handles btnBrowse2.Click
         Dim myof As New OpenFileDialog
         myof.Filter = "XML File|*.xml|All Files|*.*"
         If myof.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -39,7 +39,7 @@ Friend Class TestUser
         ElseIf TypeOf f Is frmAbout Then
             DirectCast(f, frmAbout).Button1.PerformClick()
         ElseIf TypeOf f Is frmTekOpen OrElse TypeOf f Is frmHawOpen Then
-            For Each browse As String In {"frmBrowse1", "frmBrowse2"}
+            For Each browse As String In {"btnBrowse1", "btnBrowse2"}
                 If paths.Count > 0 Then DirectCast(f.Controls.Find(browse, True)(0), Button).PerformClick()
             Next
             Dim closed As Boolean = False
