@@ -6,8 +6,7 @@ Public Class frmHawOpen
 
         dlg.Filter = "SIF File|*.sif|All Files|*.*"
 
-        Dim r As DialogResult = dlg.ShowDialog()
-        If r = Windows.Forms.DialogResult.OK Then
+        If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.txtSIF1.Text = dlg.FileName
             ' The file is loaded as soon as it is picked, so frmMain holds the table before
             ' Continue is pressed.
@@ -22,8 +21,7 @@ Public Class frmHawOpen
 
         dlg.Filter = "SIF File|*.sif|All Files|*.*"
 
-        Dim r As DialogResult = dlg.ShowDialog()
-        If r = Windows.Forms.DialogResult.OK Then
+        If dlg.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Me.txtSIF2.Text = dlg.FileName
             frmMain.mysif2 = clsSIF.SIFToDT(Me.txtSIF2.Text)
         End If
