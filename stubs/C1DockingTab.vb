@@ -1,9 +1,6 @@
 ' Stand-in for ComponentOne's C1DockingTab and C1DockingTabPage (C1.Win.C1Command), which no
 ' registry here serves: a plain TabControl and TabPage with only the members that frmMain and
 ' clsSIF use. TabVisible takes a page's tab out of the strip and puts it back in its place.
-Imports System
-Imports System.Collections.Generic
-Imports System.Windows.Forms
 
 Namespace C1.Win.C1Command
 
